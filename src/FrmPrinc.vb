@@ -37,6 +37,13 @@ Friend NotInheritable Class FrmPrinc
 
     End Sub
 
+    Private Sub MnuFileExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnuFileExit.Click
+
+        ' La fermeture de la fenêtre principale termine le programme
+        Close()
+
+    End Sub
+
     Private Sub RefreshLists()
 
         If mDocument Is Nothing = True Then
