@@ -98,7 +98,7 @@ Friend NotInheritable Class ClsKey
         lCollecNames.AddRange(mKeys.Keys)
 
         ' An item not found gives index -1, which throws.
-        mKeys.Remove(lCollecNames(IndexOf(item)))
+        Return mKeys.Remove(lCollecNames(IndexOf(item)))
     End Function
 
     Public Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of ClsKey) Implements System.Collections.Generic.IEnumerable(Of ClsKey).GetEnumerator

@@ -59,7 +59,7 @@ Friend NotInheritable Class ClsListValues
         lCollecNames.AddRange(mValues.Keys)
 
         ' An item not found gives index -1, which throws.
-        mValues.Remove(lCollecNames(IndexOf(item)))
+        Return mValues.Remove(lCollecNames(IndexOf(item)))
     End Function
 
     Public Function GetEnumerator() As System.Collections.Generic.IEnumerator(Of ClsValue) Implements System.Collections.Generic.IEnumerable(Of ClsValue).GetEnumerator

@@ -33,11 +33,11 @@ Friend NotInheritable Class ClsValue
             lName = pStr.Substring(2)
         Else
             For lIdx As Integer = 1 To pStr.Length - 1
-                ' A quote right after a backslash is part of the name; only the first unescaped
-                ' quote closes it.
+                ' A quote after an odd run of backslashes is part of the name; only the first
+                ' unescaped quote closes it.
                 If pStr.Substring(lIdx, 1) = Chr(34) Then
                     '(34 = ")
-                    If lName.Substring(lName.Length - 1, 1) = "\" Then
+                    If (lName.Length - lName.TrimEnd("\"c).Length) Mod 2 = 1 Then
                         '(92 = \)
                         ' Caractère accentué, il est déjà ajouté
                     Else

@@ -27,6 +27,7 @@ Public Class ClsTestDocument
     <Theory>
     <InlineData("""Nom""=""Valeur""", "Nom", "REG_SZ", "Valeur")>
     <InlineData("@=""défaut""", "", "REG_SZ", "défaut")>
+    <InlineData("""C:\\Temp\\""=""dossier""", "C:\\Temp\\", "REG_SZ", "dossier")>
     <InlineData("""D""=dword:00000102", "D", "REG_DWORD", "0x00000102 (258)")>
     <InlineData("""B""=hex:01,0a,ff", "B", "REG_BINARY", "01 0A FF")>
     <InlineData("""E""=hex(2):25,00,41,00,25,00", "E", "REG_EXPAND_SZ", "%A%")>
