@@ -1,4 +1,4 @@
-' Ouverture d'un fichier REG (job 2) et affichage des valeurs d'une clé (job 3)
+' Ouverture d'un fichier REG et affichage des valeurs d'une clé
 Public Class ClsTestDocument
 
     <Fact>

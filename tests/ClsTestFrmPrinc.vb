@@ -1,4 +1,4 @@
-' Démarrage (job 1) et Fichier > Quitter (job 4), sous Xvfb
+' Démarrage et Fichier > Quitter, sous Xvfb
 Public Class ClsTestFrmPrinc
 
     <Fact>
