@@ -35,7 +35,7 @@ Friend NotInheritable Class ClsValue
             For lIdx As Integer = 1 To pStr.Length - 1
                 ' A quote after an odd run of backslashes is part of the name; only the first
                 ' unescaped quote closes it.
-                If pStr.Substring(lIdx, 1) = Chr(34) Then
+                If pStr.Substring(lIdx, 1) = ControlChars.Quote Then
                     '(34 = ")
                     If (lName.Length - lName.TrimEnd("\"c).Length) Mod 2 = 1 Then
                         '(92 = \)
@@ -63,7 +63,7 @@ Friend NotInheritable Class ClsValue
         ' The type comes from the data prefix. "hex:", "hex(2):" and "hex(7):" must be tested
         ' before the plain "hex" branch, which takes every other hex(n) form. Data shorter than a
         ' tested prefix makes Substring throw, and the caller logs it.
-        If lName.Substring(0, 1) = Chr(34) Then
+        If lName.Substring(0, 1) = ControlChars.Quote Then
             ' REG_SZ
             mValueType = EValueType.REG_SZ
             mValue = New System.Text.UTF8Encoding().GetBytes(lName.Substring(1, lName.Length - 2))
