@@ -25,12 +25,14 @@ Friend NotInheritable Class ClsValue
     Public Sub New(ByVal pStr As String)
         ' Nom de la clé
         Dim lName As String = ""
+        ' Données de la valeur
+        Dim lData As String = ""
         ' The default value keeps an empty name; Substring(2) skips "@=", so any space around the
         ' equals sign stays in the data.
         If pStr.Substring(0, 1) = "@" Then
             ' Chaine par défaut
             mName = ""
-            lName = pStr.Substring(2)
+            lData = pStr.Substring(2)
         Else
             For lIdx As Integer = 1 To pStr.Length - 1
                 ' A quote after an odd run of backslashes is part of the name; only the first
@@ -55,7 +57,7 @@ Friend NotInheritable Class ClsValue
             Next
 
             mName = lName
-            lName = pStr
+            lData = pStr
         End If
 
         ' Valeur de la clé
@@ -63,19 +65,19 @@ Friend NotInheritable Class ClsValue
         ' The type comes from the data prefix. "hex:", "hex(2):" and "hex(7):" must be tested
         ' before the plain "hex" branch, which takes every other hex(n) form. Data shorter than a
         ' tested prefix makes Substring throw, and the caller logs it.
-        If lName.Substring(0, 1) = ControlChars.Quote Then
+        If lData.Substring(0, 1) = ControlChars.Quote Then
             ' REG_SZ
             mValueType = EValueType.REG_SZ
-            mValue = New System.Text.UTF8Encoding().GetBytes(lName.Substring(1, lName.Length - 2))
+            mValue = New System.Text.UTF8Encoding().GetBytes(lData.Substring(1, lData.Length - 2))
 
-        ElseIf lName.Substring(0, 4) = "hex:" Then
+        ElseIf lData.Substring(0, 4) = "hex:" Then
             ' REG_BINARY
             mValueType = EValueType.REG_BINARY
             lCollecId.Clear()
             ' Hex data wraps onto more lines that end in "\" and CRLF. Each separator becomes a
             ' comma, and the empty entries this leaves are skipped below.
-            lName = lName.Substring(4).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
-            lCollecId.AddRange(lName.Split(","c))
+            lData = lData.Substring(4).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
+            lCollecId.AddRange(lData.Split(","c))
 
             Dim lCollec As New List(Of Byte)
             For lIdx As Integer = 0 To lCollecId.Count - 1
@@ -88,12 +90,12 @@ Friend NotInheritable Class ClsValue
 
             mValue = lCollec.ToArray
 
-        ElseIf lName.Substring(0, 7) = "hex(2):" Then
+        ElseIf lData.Substring(0, 7) = "hex(2):" Then
             ' REG_EXPAND_SZ
             mValueType = EValueType.REG_EXPAND_SZ
             lCollecId.Clear()
-            lName = lName.Substring(7).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
-            lCollecId.AddRange(lName.Split(","c))
+            lData = lData.Substring(7).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
+            lCollecId.AddRange(lData.Split(","c))
 
             Dim lCollec As New List(Of Byte)
             For lIdx As Integer = 0 To lCollecId.Count - 1
@@ -104,12 +106,12 @@ Friend NotInheritable Class ClsValue
 
             mValue = lCollec.ToArray
 
-        ElseIf lName.Substring(0, 7) = "hex(7):" Then
+        ElseIf lData.Substring(0, 7) = "hex(7):" Then
             ' REG_MULTI_SZ
             mValueType = EValueType.REG_MULTI_SZ
             lCollecId.Clear()
-            lName = lName.Substring(7).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
-            lCollecId.AddRange(lName.Split(","c))
+            lData = lData.Substring(7).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
+            lCollecId.AddRange(lData.Split(","c))
 
             Dim lCollec As New List(Of Byte)
             For lIdx As Integer = 0 To lCollecId.Count - 1
@@ -120,13 +122,13 @@ Friend NotInheritable Class ClsValue
 
             mValue = lCollec.ToArray
 
-        ElseIf lName.Substring(0, 3) = "hex" Then
+        ElseIf lData.Substring(0, 3) = "hex" Then
             ' REG_NONE
             mValueType = EValueType.REG_NONE
             lCollecId.Clear()
             ' Data is taken from after the first colon, whatever number the hex form carries.
-            lName = lName.Substring(lName.IndexOf(":"c) + 1).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
-            lCollecId.AddRange(lName.Split(","c))
+            lData = lData.Substring(lData.IndexOf(":"c) + 1).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
+            lCollecId.AddRange(lData.Split(","c))
 
             Dim lCollec As New List(Of Byte)
             For lIdx As Integer = 0 To lCollecId.Count - 1
@@ -137,16 +139,16 @@ Friend NotInheritable Class ClsValue
 
             mValue = lCollec.ToArray
 
-        ElseIf lName.Substring(0, 5) = "dword" Then
+        ElseIf lData.Substring(0, 5) = "dword" Then
             ' REG_DWORD
             mValueType = EValueType.REG_DWORD
             ' Substring(6) skips "dword:". The 8 digits are stored as 4 bytes in text order, so
             ' "dword:00000102" gives 00 00 01 02.
-            lName = lName.Substring(6)
+            lData = lData.Substring(6)
             ReDim mValue(3)
             For lIdx As Integer = 0 To 3
                 ' Fewer than 8 digits makes Substring throw.
-                mValue(lIdx) = CByte(Val("&h" & lName.Substring(lIdx * 2, 2)))
+                mValue(lIdx) = CByte(Val("&h" & lData.Substring(lIdx * 2, 2)))
             Next
 
         Else
