@@ -61,7 +61,7 @@ Friend NotInheritable Class ClsValue
         End If
 
         ' Valeur de la clé
-        Dim lCollecId As New List(Of String)
+        Dim lCollecHex As New List(Of String)
         ' The type comes from the data prefix. "hex:", "hex(2):" and "hex(7):" must be tested
         ' before the plain "hex" branch, which takes every other hex(n) form. Data shorter than a
         ' tested prefix makes Substring throw, and the caller logs it.
@@ -73,18 +73,18 @@ Friend NotInheritable Class ClsValue
         ElseIf lData.Substring(0, 4) = "hex:" Then
             ' REG_BINARY
             mValueType = EValueType.REG_BINARY
-            lCollecId.Clear()
+            lCollecHex.Clear()
             ' Hex data wraps onto more lines that end in "\" and CRLF. Each separator becomes a
             ' comma, and the empty entries this leaves are skipped below.
             lData = lData.Substring(4).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
-            lCollecId.AddRange(lData.Split(","c))
+            lCollecHex.AddRange(lData.Split(","c))
 
             Dim lCollec As New List(Of Byte)
-            For lIdx As Integer = 0 To lCollecId.Count - 1
-                If lCollecId(lIdx).Length > 0 Then
+            For lIdx As Integer = 0 To lCollecHex.Count - 1
+                If lCollecHex(lIdx).Length > 0 Then
                     ' Each token is read as hex, so "0a" gives 10; a token above FF makes CByte
                     ' throw.
-                    lCollec.Add(CByte(Val("&h" & lCollecId(lIdx))))
+                    lCollec.Add(CByte(Val("&h" & lCollecHex(lIdx))))
                 End If
             Next
 
@@ -93,14 +93,14 @@ Friend NotInheritable Class ClsValue
         ElseIf lData.Substring(0, 7) = "hex(2):" Then
             ' REG_EXPAND_SZ
             mValueType = EValueType.REG_EXPAND_SZ
-            lCollecId.Clear()
+            lCollecHex.Clear()
             lData = lData.Substring(7).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
-            lCollecId.AddRange(lData.Split(","c))
+            lCollecHex.AddRange(lData.Split(","c))
 
             Dim lCollec As New List(Of Byte)
-            For lIdx As Integer = 0 To lCollecId.Count - 1
-                If lCollecId(lIdx).Length > 0 Then
-                    lCollec.Add(CByte(Val("&h" & lCollecId(lIdx))))
+            For lIdx As Integer = 0 To lCollecHex.Count - 1
+                If lCollecHex(lIdx).Length > 0 Then
+                    lCollec.Add(CByte(Val("&h" & lCollecHex(lIdx))))
                 End If
             Next
 
@@ -109,14 +109,14 @@ Friend NotInheritable Class ClsValue
         ElseIf lData.Substring(0, 7) = "hex(7):" Then
             ' REG_MULTI_SZ
             mValueType = EValueType.REG_MULTI_SZ
-            lCollecId.Clear()
+            lCollecHex.Clear()
             lData = lData.Substring(7).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
-            lCollecId.AddRange(lData.Split(","c))
+            lCollecHex.AddRange(lData.Split(","c))
 
             Dim lCollec As New List(Of Byte)
-            For lIdx As Integer = 0 To lCollecId.Count - 1
-                If lCollecId(lIdx).Length > 0 Then
-                    lCollec.Add(CByte(Val("&h" & lCollecId(lIdx))))
+            For lIdx As Integer = 0 To lCollecHex.Count - 1
+                If lCollecHex(lIdx).Length > 0 Then
+                    lCollec.Add(CByte(Val("&h" & lCollecHex(lIdx))))
                 End If
             Next
 
@@ -125,15 +125,15 @@ Friend NotInheritable Class ClsValue
         ElseIf lData.Substring(0, 3) = "hex" Then
             ' REG_NONE
             mValueType = EValueType.REG_NONE
-            lCollecId.Clear()
+            lCollecHex.Clear()
             ' Data is taken from after the first colon, whatever number the hex form carries.
             lData = lData.Substring(lData.IndexOf(":"c) + 1).Replace(" ", ",").Replace("\", ",").Replace(vbCrLf, ",")
-            lCollecId.AddRange(lData.Split(","c))
+            lCollecHex.AddRange(lData.Split(","c))
 
             Dim lCollec As New List(Of Byte)
-            For lIdx As Integer = 0 To lCollecId.Count - 1
-                If lCollecId(lIdx).Length > 0 Then
-                    lCollec.Add(CByte(Val("&h" & lCollecId(lIdx))))
+            For lIdx As Integer = 0 To lCollecHex.Count - 1
+                If lCollecHex(lIdx).Length > 0 Then
+                    lCollec.Add(CByte(Val("&h" & lCollecHex(lIdx))))
                 End If
             Next
 
